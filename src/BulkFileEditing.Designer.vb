@@ -491,7 +491,7 @@ Partial Class BulkFileEditing
         'SoftwareChooser
         '
         Me.SoftwareChooser.Cursor = System.Windows.Forms.Cursors.Default
-        Me.SoftwareChooser.DataBindings.Add(New System.Windows.Forms.Binding("Name", My.MySettings.Default, "SoftwareChoice", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        Me.SoftwareChooser.DataBindings.Add(New System.Windows.Forms.Binding("Name", My.MySettings.Default, "as_SoftwareChoice", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
         Me.SoftwareChooser.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.SoftwareChooser.Enabled = False
         Me.SoftwareChooser.FormattingEnabled = True
@@ -552,7 +552,7 @@ Partial Class BulkFileEditing
         'ToolTipHelper
         '
         Me.ToolTipHelper.AutomaticDelay = 50
-        Me.ToolTipHelper.AutoPopDelay = 0
+        Me.ToolTipHelper.AutoPopDelay = 5000
         Me.ToolTipHelper.InitialDelay = 50
         Me.ToolTipHelper.ReshowDelay = 10
         Me.ToolTipHelper.ShowAlways = True
