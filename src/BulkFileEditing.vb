@@ -318,7 +318,7 @@ Public Class BulkFileEditing
     End Sub
 
 
-    Private Sub AutodeskLocationBTN_Click(sender As Object, e As EventArgs)
+    Private Sub AutodeskLocationBTN_Click(sender As Object, e As EventArgs) Handles btn_AutodeskLocation.Click
         Dim boi = AutodeskLocator.ShowDialog()
         If boi = DialogResult.OK Then
             txt_AcadLocation.Text = AutodeskLocator.FileName
