@@ -302,6 +302,7 @@ Public Class BulkFileEditing
 
     Private Sub SourceFileDirectoryTB_TextChanged(sender As Object, e As EventArgs) Handles txt_SourceDirectory.TextChanged
         'tb shows src folder selected
+        CheckIfSrcExistsAndUpdateUiAccordingly()
     End Sub
 
     Private Sub TargetDirectory_Click(sender As Object, e As EventArgs) Handles btn_TargetDirectory.Click

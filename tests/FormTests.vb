@@ -42,6 +42,35 @@ Public Class FormTests
     End Sub
 
     <Fact>
+    Public Sub TheSourceBoxEnablesStartWhileItsFolderExistsAndEndsInOneBackslash()
+        Dim form = OpenForm()
+        form.txt_SourceDirectory.Text = NewFolder()
+        Assert.True(form.btn_Start.Enabled)
+        Assert.True(form.txt_ChosenCommands.Enabled)
+
+        form.txt_SourceDirectory.Text = "/gibt/es/nicht"
+        Assert.False(form.btn_Start.Enabled)
+        Assert.False(form.txt_ChosenCommands.Enabled)
+
+        Raise(form.txt_SourceDirectory, "Leave", EventArgs.Empty)
+        Raise(form.txt_SourceDirectory, "Leave", EventArgs.Empty)
+        Assert.Equal("/gibt/es/nicht\", form.txt_SourceDirectory.Text)
+        form.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DateienSpeichernTogglesTheTargetControls()
+        Dim form = OpenForm()
+        form.DoSave.Checked = False
+        Assert.False(form.txt_TargetDirectory.Enabled)
+        Assert.False(form.btn_TargetDirectory.Enabled)
+        form.DoSave.Checked = True
+        Assert.True(form.txt_TargetDirectory.Enabled)
+        Assert.True(form.btn_TargetDirectory.Enabled)
+        form.Close()
+    End Sub
+
+    <Fact>
     Public Sub HoveringGivesTheScriptButtonsTypeListFilterAndCommandsTheirTooltips()
         Dim form = OpenForm()
         For Each control As Control In {form.btn_SaveScript, form.btn_LoadScript, form.txt_FileNameFilter, form.txt_FilterBox, form.txt_ChosenCommands}
