@@ -446,7 +446,7 @@ Public Class BulkFileEditing
             ElseIf txt_ChosenCommands.Lines.Last.Length = 0 Then
                 txt_ChosenCommands.Text = txt_ChosenCommands.Text & thing
             Else
-                txt_ChosenCommands.Text = txt_ChosenCommands.Text & vbCr & thing
+                txt_ChosenCommands.Text = txt_ChosenCommands.Text & vbLf & thing
             End If
         End If
     End Sub
