@@ -79,6 +79,9 @@ Public Class BulkFileEditing
     Private Sub AcadWorker_DoWork(sender As Object, e As DoWorkEventArgs) Handles AcadWorker.DoWork
         If tFiles.Count > 0 Then
             Dim AppMngr As New AppManager
+            ' A new batch counts and logs from the start.
+            tCurrProgress = 0
+            tLogData.Clear()
             tStartTime = Now
             tLogFullPath = (GetFolderPath(LOGFOLDER) & "\" & LOGFILENAME & Format(tStartTime, "yyyyMMdd-HHmmss") & ".log")
             CreateFolderIfNotExists(LOGFOLDER)
@@ -86,6 +89,15 @@ Public Class BulkFileEditing
             ' it. A second run within the same second gets the same name and truncates it.
             System.IO.File.Create(tLogFullPath).Dispose()
             LogAThing("Logging Started", False)
+
+            ' The controls belong to the UI thread, so they are read there, through the context
+            ' captured in Load. They stay locked while the run lasts.
+            Dim saveFiles As Boolean, sourceDirectory As String = Nothing, targetDirectory As String = Nothing
+            tContext.Send(Sub()
+                              saveFiles = DoSave.Checked
+                              sourceDirectory = txt_SourceDirectory.Text
+                              targetDirectory = txt_TargetDirectory.Text
+                          End Sub, Nothing)
 
             Dim cyc As Integer = 0
             For Each file As FileInfo In tFiles
@@ -115,14 +127,14 @@ Public Class BulkFileEditing
                 While Not tAsyncDoWork
                 End While
 
-                If DoSave.Checked Then
+                If saveFiles Then
                     Dim dirname = file.DirectoryName
                     ' Strips the source folder prefix to mirror the tree under the target. Both
                     ' paths end in "\" from AddBackSlashToPathsIfNeeded. Source "C:\in\" and file
                     ' "C:\in\a\b.dwg" give "a\b.dwg", and target "D:\out\" then gives
                     ' "D:\out\a\b.dwg".
-                    Dim ctarget = file.FullName.Remove(0, txt_SourceDirectory.Text.Length)
-                    Dim resultingpath = (txt_TargetDirectory.Text & ctarget)
+                    Dim ctarget = file.FullName.Remove(0, sourceDirectory.Length)
+                    Dim resultingpath = (targetDirectory & ctarget)
                     CreateFolderIfNotExists(Path.GetDirectoryName(resultingpath))
                     AppMngr.SaveFileAs(resultingpath)
                     LogAThing("File Saved", True)
@@ -149,7 +161,8 @@ Public Class BulkFileEditing
         End If
 
         tCurrentPID = 0
-        tFiles = Nothing
+        ' An empty list, so that the next Start gathers the files of a new batch.
+        tFiles = New List(Of FileInfo)
 
     End Sub
 

@@ -34,6 +34,7 @@ Public Class RunTests
         form.btn_Start.PerformClick()
         SetField(form, "tCommands", form.txt_ChosenCommands.Text)
         form.ProgressBar.Maximum = CType(GetField(form, "tFiles"), List(Of FileInfo)).Count
+        SetField(form, "tAsyncDoWork", True)
         form.AcadWorker.RunWorkerAsync()
     End Sub
 
@@ -74,6 +75,15 @@ Public Class RunTests
         Assert.Contains("Acad Starting", log)
         Assert.Single(log.Split(vbCr).Where(Function(l) l.EndsWith("Acad Restarting")))
         Assert.Contains("Total Time", log)
+
+        ' A second batch with a file fewer: after the run, Pause and then Fortsetzen (Start) gather the files again.
+        File.Delete(Path.Combine(tSource, "teil2.dxf"))
+        form.btn_Stop.PerformClick()
+        StartBehindTheLicenceCheck(form)
+        PumpWhile(Function() form.AcadWorker.IsBusy)
+        Assert.Equal("2/2", form.ProgressCount.Text)
+        log = File.ReadAllText(LogFiles().OrderBy(Function(f) File.GetLastWriteTime(f)).Last())
+        Assert.Single(log.Split(vbCr).Where(Function(l) l.EndsWith("Logging Started")))
 
         form.txt_ChosenCommands.Text = "geändert"
         form.Close()
