@@ -46,6 +46,10 @@ Public Class RunTests
         Return If(Directory.Exists(tLogs), Directory.GetFiles(tLogs, "BFE-log-*.log"), {})
     End Function
 
+    Private Function NewestLog() As String
+        Return File.ReadAllText(LogFiles().OrderBy(Function(f) File.GetLastWriteTime(f)).Last())
+    End Function
+
     <Fact>
     Public Sub StartGathersTheFilesButTheLicenceCheckRefusesTheRun()
         Dim logsBefore = LogFiles().Length
@@ -71,7 +75,7 @@ Public Class RunTests
         Assert.Equal("Inhalt unter/teil3.dwg" & vbLf & Sent, File.ReadAllText(Path.Combine(tTarget, "unter", "teil3.dwg")))
         Assert.Equal("Fertig!", form.ProgressName.Text)
         Assert.Equal("3/3", form.ProgressCount.Text)
-        Dim log = File.ReadAllText(LogFiles().OrderBy(Function(f) File.GetLastWriteTime(f)).Last())
+        Dim log = NewestLog()
         Assert.Contains("Acad Starting", log)
         Assert.Single(log.Split(vbCr).Where(Function(l) l.EndsWith("Acad Restarting")))
         Assert.Contains("Total Time", log)
@@ -82,7 +86,7 @@ Public Class RunTests
         StartBehindTheLicenceCheck(form)
         PumpWhile(Function() form.AcadWorker.IsBusy)
         Assert.Equal("2/2", form.ProgressCount.Text)
-        log = File.ReadAllText(LogFiles().OrderBy(Function(f) File.GetLastWriteTime(f)).Last())
+        log = NewestLog()
         Assert.Single(log.Split(vbCr).Where(Function(l) l.EndsWith("Logging Started")))
 
         form.txt_ChosenCommands.Text = "geändert"
