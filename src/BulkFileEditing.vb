@@ -133,8 +133,8 @@ Public Class BulkFileEditing
                     ' paths end in "\" from AddBackSlashToPathsIfNeeded. Source "C:\in\" and file
                     ' "C:\in\a\b.dwg" give "a\b.dwg", and target "D:\out\" then gives
                     ' "D:\out\a\b.dwg".
-                    Dim ctarget = file.FullName.Remove(0, sourceDirectory.Length)
-                    Dim resultingpath = (targetDirectory & ctarget)
+                    Dim relativePath = file.FullName.Remove(0, sourceDirectory.Length)
+                    Dim resultingpath = (targetDirectory & relativePath)
                     CreateFolderIfNotExists(Path.GetDirectoryName(resultingpath))
                     AppMngr.SaveFileAs(resultingpath)
                     LogAThing("File Saved", True)
@@ -191,7 +191,7 @@ Public Class BulkFileEditing
         StopInterop()
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub SoftwareChooser_SelectedIndexChanged(sender As Object, e As EventArgs)
         tSoftwareChoice = SoftwareChooser.SelectedItem
     End Sub
 
@@ -243,28 +243,28 @@ Public Class BulkFileEditing
         End If
 
         Dim filterFiles = txt_FilterBox.Text.Split("|")
-        Dim toDeldis As New List(Of Integer)
+        Dim indicesToRemove As New List(Of Integer)
         If txt_FilterBox.Text <> String.Empty Then
             'remove files/directories that should not be worked on
-            For Each ftest In tFiles
-                For Each digga In filterFiles
+            For Each file In tFiles
+                For Each pattern In filterFiles
                     ' A file is dropped if its name without extension misses any one pattern, so
                     ' all patterns must match. With "*beispiel*|*muster*" only names containing
                     ' both stay. The match ignores case.
-                    If IO.Path.GetFileNameWithoutExtension(ftest.Name).ToLower Like digga.ToLower = False Then
-                        toDeldis.Add(tFiles.IndexOf(ftest))
+                    If IO.Path.GetFileNameWithoutExtension(file.Name).ToLower Like pattern.ToLower = False Then
+                        indicesToRemove.Add(tFiles.IndexOf(file))
                         Exit For
                     End If
                 Next
             Next
         End If
 
-        Dim incc As Integer = 0
+        Dim removedCount As Integer = 0
         ' Indices were collected in ascending order. Each removal shifts the rest down by one, so
-        ' incc compensates: [1, 3] becomes RemoveAt(1) and then RemoveAt(2).
-        For Each deb In toDeldis
-            tFiles.RemoveAt(deb - incc)
-            incc += 1
+        ' removedCount compensates: [1, 3] becomes RemoveAt(1) and then RemoveAt(2).
+        For Each index In indicesToRemove
+            tFiles.RemoveAt(index - removedCount)
+            removedCount += 1
         Next
 
         Dim fil As New FileInfo(System.Reflection.Assembly.GetExecutingAssembly().Location)
@@ -306,8 +306,8 @@ Public Class BulkFileEditing
 #Region "UIEvents"
 
     Private Sub SourceDirectory_Click(sender As Object, e As EventArgs) Handles btn_SourceDirectory.Click
-        Dim boi = FolderBrowserDialog.ShowDialog()
-        If boi = DialogResult.OK Then
+        Dim dialogRes = FolderBrowserDialog.ShowDialog()
+        If dialogRes = DialogResult.OK Then
             txt_SourceDirectory.Text = FolderBrowserDialog.SelectedPath
         Else
         End If
@@ -319,8 +319,8 @@ Public Class BulkFileEditing
     End Sub
 
     Private Sub TargetDirectory_Click(sender As Object, e As EventArgs) Handles btn_TargetDirectory.Click
-        Dim boi = FolderBrowserDialog.ShowDialog()
-        If boi = DialogResult.OK Then
+        Dim dialogRes = FolderBrowserDialog.ShowDialog()
+        If dialogRes = DialogResult.OK Then
             txt_TargetDirectory.Text = FolderBrowserDialog.SelectedPath
         Else
         End If
@@ -333,8 +333,8 @@ Public Class BulkFileEditing
 
 
     Private Sub AutodeskLocationBTN_Click(sender As Object, e As EventArgs) Handles btn_AutodeskLocation.Click
-        Dim boi = AutodeskLocator.ShowDialog()
-        If boi = DialogResult.OK Then
+        Dim dialogRes = AutodeskLocator.ShowDialog()
+        If dialogRes = DialogResult.OK Then
             txt_AcadLocation.Text = AutodeskLocator.FileName
         Else
         End If
@@ -377,17 +377,17 @@ Public Class BulkFileEditing
 #Region "ProgressUpdate"
 
     Private Sub UpdateProgressName()
-        Dim rt As String
+        Dim progressText As String
 
         If tCurrFileName = tDoneCodewort Then
-            rt = "Fertig!"
+            progressText = "Fertig!"
         Else
             ' Removing one character fewer keeps the source folder's trailing "\". Source "C:\in\"
             ' and file "C:\in\a.dwg" show "...\a.dwg".
-            rt = "Datei in Bearbeitung: ..." & tCurrFileName.Remove(0, txt_SourceDirectory.Text.Length - 1)
+            progressText = "Datei in Bearbeitung: ..." & tCurrFileName.Remove(0, txt_SourceDirectory.Text.Length - 1)
         End If
 
-        ProgressName.Text = rt
+        ProgressName.Text = progressText
         UpdateProgressBar()
     End Sub
 
@@ -425,12 +425,12 @@ Public Class BulkFileEditing
 
     Private Sub SaveScript()
         Dim thing As String = Nothing
-        Dim shit As String = ""
+        Dim script As String = ""
         ' After a run has started, the text box is disabled and tCommands holds the script in use.
         If tAsyncHasBeenStarted = True Then
-            shit = tCommands
+            script = tCommands
         Else
-            shit = txt_ChosenCommands.Text
+            script = txt_ChosenCommands.Text
         End If
 
 
@@ -443,23 +443,23 @@ Public Class BulkFileEditing
             Dim totalFilePath = Path.Combine(SCRIPTSFOLDER, filePath)
             ' Create truncates an existing file, so the append replaces its old content.
             System.IO.File.Create(totalFilePath).Dispose()
-            System.IO.File.AppendAllText(totalFilePath, shit)
+            System.IO.File.AppendAllText(totalFilePath, script)
         End If
     End Sub
 
     Private Sub LoadScript()
-        Dim thing As String = Nothing
+        Dim script As String = Nothing
 
         CreateFolderIfNotExists(SCRIPTSFOLDER)
         Dim dialogRes As DialogResult = LoadScriptDialog.ShowDialog
         If dialogRes = DialogResult.OK Then
-            thing = My.Computer.FileSystem.ReadAllText(LoadScriptDialog.FileName)
+            script = My.Computer.FileSystem.ReadAllText(LoadScriptDialog.FileName)
             If txt_ChosenCommands.Text.Length = 0 Then
-                txt_ChosenCommands.Text = thing
+                txt_ChosenCommands.Text = script
             ElseIf txt_ChosenCommands.Lines.Last.Length = 0 Then
-                txt_ChosenCommands.Text = txt_ChosenCommands.Text & thing
+                txt_ChosenCommands.Text = txt_ChosenCommands.Text & script
             Else
-                txt_ChosenCommands.Text = txt_ChosenCommands.Text & vbLf & thing
+                txt_ChosenCommands.Text = txt_ChosenCommands.Text & vbLf & script
             End If
         End If
     End Sub
@@ -498,8 +498,8 @@ Public Class BulkFileEditing
         If Not tNewLine Then
             prevtext = String.Empty
         End If
-        Dim spacer As String = Format(Now(), "HH:mm:ss")
-        tLogData.Append(prevtext & spacer & " " & tText)
+        Dim timeStamp As String = Format(Now(), "HH:mm:ss")
+        tLogData.Append(prevtext & timeStamp & " " & tText)
     End Sub
 
 #End Region
@@ -593,8 +593,8 @@ Public Class BulkFileEditing
     Private Sub AutodeskLocationTB_DragDrop(sender As Object, e As DragEventArgs) Handles txt_AcadLocation.DragDrop
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             Dim MyFiles() As String
-            Dim tActLoca As String = String.Empty
-            Dim tArgas As String = String.Empty
+            Dim tLocation As String = String.Empty
+            Dim tArguments As String = String.Empty
 
             ' Assign the files to an array.
             MyFiles = e.Data.GetData(DataFormats.FileDrop)
@@ -605,19 +605,19 @@ Public Class BulkFileEditing
                     Dim wsh = CreateObject("WScript.Shell")
                     ' Resolves the shortcut through WScript.Shell into its target executable and
                     ' its arguments.
-                    tActLoca = wsh.CreateShortcut(MyFiles.FirstOrDefault).TargetPath
-                    tArgas = wsh.CreateShortcut(MyFiles.FirstOrDefault).Arguments
+                    tLocation = wsh.CreateShortcut(MyFiles.FirstOrDefault).TargetPath
+                    tArguments = wsh.CreateShortcut(MyFiles.FirstOrDefault).Arguments
 
 
                 Case ".exe"
-                    tActLoca = IO.Path.GetFullPath(file)
+                    tLocation = IO.Path.GetFullPath(file)
 
                 Case Else
 
             End Select
 
-            txt_AcadLocation.Text = tActLoca
-            txt_AcadParameters.Text = tArgas
+            txt_AcadLocation.Text = tLocation
+            txt_AcadParameters.Text = tArguments
         End If
 
 
@@ -660,7 +660,7 @@ Public Class BulkFileEditing
         ToolTipHelper.SetToolTip(txt_FilterBox, "Multiple Filter mit ""|"" trennen; z.B: *Beispiel*|*Mustermann*")
     End Sub
 
-    Private Sub txt_ChosenCOmmands_MouseHover(sender As Object, e As EventArgs) Handles txt_ChosenCommands.MouseHover
+    Private Sub txt_ChosenCommands_MouseHover(sender As Object, e As EventArgs) Handles txt_ChosenCommands.MouseHover
         ToolTipHelper.SetToolTip(txt_ChosenCommands, "statt Leerzeichen und Enter-Tasten bitte das Symbol "";"" schreiben")
     End Sub
 
@@ -668,7 +668,7 @@ Public Class BulkFileEditing
 
     End Sub
 
-    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles txt_AcadParameters.TextChanged
+    Private Sub txt_AcadParameters_TextChanged(sender As Object, e As EventArgs) Handles txt_AcadParameters.TextChanged
 
     End Sub
 
