@@ -424,7 +424,6 @@ Public Class BulkFileEditing
     End Sub
 
     Private Sub SaveScript()
-        Dim thing As String = Nothing
         Dim script As String = ""
         ' After a run has started, the text box is disabled and tCommands holds the script in use.
         If tAsyncHasBeenStarted = True Then
@@ -517,9 +516,6 @@ Public Class BulkFileEditing
 
             For Each Line In cList
                 If Line.Trim <> String.Empty Then
-                    Dim preText As String = ""
-                    Dim currLine As Integer = Array.IndexOf(cList, Line)
-
                     AcadWorker.ReportProgress(0, ProgressReport.NewCommand)
 
                     ' ";" stands for Enter or space, as the tooltip tells the user.
@@ -582,7 +578,6 @@ Public Class BulkFileEditing
             Dim file = e.Data.GetData("FileName")(0)
             Dim allowedFileExtensions() As String = {".lnk", ".exe"}
             If allowedFileExtensions.Any(Function(tElem) tElem = IO.Path.GetExtension(file).ToLower) Then
-                Dim fools = 1
                 e.Effect = DragDropEffects.Copy
             Else
                 e.Effect = DragDropEffects.None
