@@ -59,8 +59,8 @@ Public Class BulkFileEditing
         ' Index 1 selects the second entry.
         SoftwareChooser.SelectedIndex = SOFTWAREDEFAULT
 
-        ' Index 1 is "Alle Unterordner", which maps to SearchOption.AllDirectories.
-        drp_FileDeepnessSelector.SelectedIndex = 1
+        ' The item "Alle Unterordner" stands at the index of SearchOption.AllDirectories.
+        drp_FileDeepnessSelector.SelectedIndex = SearchOption.AllDirectories
 
         LoadScriptDialog.InitialDirectory = SCRIPTSFOLDER
         SaveScriptDialog.InitialDirectory = SCRIPTSFOLDER
